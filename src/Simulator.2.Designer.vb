@@ -1,0 +1,51 @@
+Partial Class Simulator
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents DisplayLine1 As System.Windows.Forms.Label
+    Friend WithEvents ControllerUpdateTimer As System.Windows.Forms.Timer
+    Friend WithEvents DisplayLine2 As System.Windows.Forms.Label
+    Friend WithEvents DisplayLine1Underline As System.Windows.Forms.Label
+    Friend WithEvents DisplayLine2Underline As System.Windows.Forms.Label
+    Friend WithEvents Keypad As System.Windows.Forms.Panel
+    Friend WithEvents Button_Timers As System.Windows.Forms.PictureBox
+    Friend WithEvents Button_Close As System.Windows.Forms.PictureBox
+    Friend WithEvents Button_Open As System.Windows.Forms.PictureBox
+    Friend WithEvents Button_8 As System.Windows.Forms.PictureBox
+    Friend WithEvents Button_9 As System.Windows.Forms.PictureBox
+    Friend WithEvents Button_0 As System.Windows.Forms.PictureBox
+    Friend WithEvents Button_6 As System.Windows.Forms.PictureBox
+    Friend WithEvents Button_Cancel As System.Windows.Forms.PictureBox
+    Friend WithEvents Button_3 As System.Windows.Forms.PictureBox
+    Friend WithEvents Button_Install As System.Windows.Forms.PictureBox
+    Friend WithEvents Button_History As System.Windows.Forms.PictureBox
+    Friend WithEvents Button_7 As System.Windows.Forms.PictureBox
+    Friend WithEvents Button_5 As System.Windows.Forms.PictureBox
+    Friend WithEvents Button_4 As System.Windows.Forms.PictureBox
+    Friend WithEvents Button_1 As System.Windows.Forms.PictureBox
+    Friend WithEvents Button_2 As System.Windows.Forms.PictureBox
+    Friend WithEvents MainMenu As System.Windows.Forms.MenuStrip
+    Friend WithEvents StatusBar As System.Windows.Forms.StatusStrip
+    Friend WithEvents File As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ExitSim As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Help As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Website As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents About As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CurrentStatus As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents inputsGroup As GroupBox
+    Friend WithEvents valvesGroup As GroupBox
+    Friend WithEvents valveBStatus As Label
+    Friend WithEvents ValveBLabel As Label
+    Friend WithEvents valveAStatus As Label
+    Friend WithEvents SalesValveLabel As Label
+    Friend WithEvents linePressureValue As NumericUpDown
+    Friend WithEvents solarVoltageValue As NumericUpDown
+    Friend WithEvents linePressureMaxLabel As Label
+    Friend WithEvents linePressureMinLabel As Label
+    Friend WithEvents Label6 As Label
+    Friend WithEvents Label5 As Label
+    Friend WithEvents Label3 As Label
+    Friend WithEvents Label4 As Label
+    Friend WithEvents linePressureSlider As TrackBar
+    Friend WithEvents batteryVoltageSlider As TrackBar
+End Class

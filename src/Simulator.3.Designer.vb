@@ -1,0 +1,53 @@
+Partial Class Simulator
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents linePressureStatus As System.Windows.Forms.CheckBox
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Button_Up As System.Windows.Forms.PictureBox
+    Friend WithEvents Button_Down As System.Windows.Forms.PictureBox
+    Friend WithEvents Button_Right As System.Windows.Forms.PictureBox
+    Friend WithEvents Button_Left As System.Windows.Forms.PictureBox
+    Friend WithEvents Button_Select As System.Windows.Forms.PictureBox
+    Friend WithEvents diffPressureValue As System.Windows.Forms.NumericUpDown
+    Friend WithEvents diffPressureMaxLabel As System.Windows.Forms.Label
+    Friend WithEvents diffPressureMinLabel As System.Windows.Forms.Label
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents diffPressureSlider As System.Windows.Forms.TrackBar
+    Friend WithEvents casingPressureValue As System.Windows.Forms.NumericUpDown
+    Friend WithEvents casingPressureMaxLabel As System.Windows.Forms.Label
+    Friend WithEvents casingPressureMinLabel As System.Windows.Forms.Label
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents casingPressureSlider As System.Windows.Forms.TrackBar
+    Friend WithEvents valveCStatus As System.Windows.Forms.Label
+    Friend WithEvents AutoCatchLabel As System.Windows.Forms.Label
+    Friend WithEvents flowDPStatus As System.Windows.Forms.CheckBox
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents casingPressureStatus As System.Windows.Forms.CheckBox
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents Button_Shortcut As PictureBox
+    Friend WithEvents ViewToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ALiEn2ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ALiEn2ExpertToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents OpenToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents SaveToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents SaveAsToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents NewToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents Label1 As Label
+    Friend WithEvents solarVoltageSlider As TrackBar
+    Friend WithEvents batteryVoltageValue As NumericUpDown
+    Friend WithEvents Label12 As Label
+    Friend WithEvents Label2 As Label
+    Friend WithEvents InstructionLabelToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents Manuals As ToolStripMenuItem
+    Friend WithEvents InstallationAndOperationsManualpdfToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ModbusCommunicationsUsersGuidepdfToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents QuickInstallGuidepdfToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents powerGroup As GroupBox
+    Friend WithEvents Label20 As Label
+    Friend WithEvents Label21 As Label
+    Friend WithEvents Label22 As Label
+    Friend WithEvents CPPower As Label
+    Friend WithEvents LPPower As Label
+    Friend WithEvents PASPower As Label
+End Class
