@@ -353,7 +353,7 @@ Partial Public Class Simulator
         If ModbusServerStarted = False Then
             ModbusServerPort = Port
             mbServ = New ModbusServer(Me, plungerController)
-            comServ = New CommunicationServer(Port, AddressOf mbServ.MyRxCallback)
+            comServ = New CommunicationServer(Port, mbServ.MyRxCallback)
             ModbusServerToolStripStatusLabel.Text = "Modbus Server listening on port " + ModbusServerPort.ToString()
             AddHandler mbServ.TraceMessage, AddressOf mbServ_TraceMessage
         Else
