@@ -607,6 +607,8 @@ Partial Class Simulator
         Me.batteryVoltageValue.Increment = New Decimal(New Integer() {25, 0, 0, 131072})
         Me.batteryVoltageValue.Location = New System.Drawing.Point(10, 112)
         Me.batteryVoltageValue.Maximum = New Decimal(New Integer() {700, 0, 0, 131072})
+        Me.batteryVoltageSlider.Maximum = 700
+        Me.batteryVoltageSlider.Minimum = 500
         Me.batteryVoltageValue.Minimum = New Decimal(New Integer() {500, 0, 0, 131072})
         Me.batteryVoltageValue.Name = "batteryVoltageValue"
         Me.batteryVoltageValue.Size = New System.Drawing.Size(53, 20)
@@ -923,8 +925,6 @@ Partial Class Simulator
         '
         Me.batteryVoltageSlider.LargeChange = 25
         Me.batteryVoltageSlider.Location = New System.Drawing.Point(9, 52)
-        Me.batteryVoltageSlider.Maximum = 700
-        Me.batteryVoltageSlider.Minimum = 500
         Me.batteryVoltageSlider.Name = "batteryVoltageSlider"
         Me.batteryVoltageSlider.Orientation = System.Windows.Forms.Orientation.Vertical
         Me.batteryVoltageSlider.Size = New System.Drawing.Size(45, 61)
