@@ -297,6 +297,40 @@ Partial Public Class Simulator
         End If
     End Sub
 
+    Private Sub SaveAsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveAsToolStripMenuItem.Click
+        Dim saveFileDialog1 As New SaveFileDialog()
+
+        saveFileDialog1.Filter = "Contoso Settings Files (*.ets)|*.ets"
+        saveFileDialog1.FilterIndex = 1
+        saveFileDialog1.RestoreDirectory = True
+
+        ' As with Open, the file name is kept and Save enabled only after a successful write.
+        If saveFileDialog1.ShowDialog() = DialogResult.OK AndAlso SaveSettings(saveFileDialog1.FileName) Then
+            currentFile = saveFileDialog1.FileName
+            SaveToolStripMenuItem.Enabled = True
+        End If
+    End Sub
+
+    Private Sub SaveToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveToolStripMenuItem.Click
+        SaveSettings(currentFile)
+    End Sub
+
+    ''' <summary>
+    ''' Writes what Open reads: the model byte, then the controller's flash memory.
+    ''' </summary>
+    Private Function SaveSettings(ByVal fileName As String) As Boolean
+        Try
+            Using myStream As Stream = System.IO.File.Create(fileName)
+                myStream.WriteByte(model)
+                plungerController.GetFlashMemory(myStream)
+            End Using
+            Return True
+        Catch Ex As Exception
+            MessageBox.Show("Cannot write file to disk. Original error: " & Ex.Message)
+            Return False
+        End Try
+    End Function
+
     Private Sub NewToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NewToolStripMenuItem.Click
         StartNewController()
     End Sub
