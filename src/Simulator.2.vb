@@ -89,10 +89,6 @@ Partial Public Class Simulator
         ' The Keypad gets focus once the form is first displayed, so keystrokes go there instead
         ' of the first input control.
         Keypad.Focus()
-        ' Mono stacks the display labels against their z-order once their windows exist, so the
-        ' underline labels would hide the text until the text labels are brought to the front.
-        DisplayLine1.BringToFront()
-        DisplayLine2.BringToFront()
     End Sub
 
     Public Sub HandleCommandLineOptions()

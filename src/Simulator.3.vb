@@ -22,6 +22,10 @@ Partial Public Class Simulator
         ln = plungerController.GetDisplayUnderline()
         DisplayLine1Underline.Text = ln.Substring(0, 16)
         DisplayLine2Underline.Text = ln.Substring(16, 16)
+        ' Mono keeps an empty label's window out of the z-order until it has text, so the underline
+        ' labels would cover the text labels unless these are brought to the front again.
+        DisplayLine1.BringToFront()
+        DisplayLine2.BringToFront()
 
         ' Valve status true means open.
         If plungerController.GetValveStatus(Valve.A) Then
