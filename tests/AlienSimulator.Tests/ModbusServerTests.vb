@@ -54,6 +54,9 @@ Public Class ModbusServerTests
             Dim again As New TcpListener(IPAddress.Any, port)
             again.Start()
             again.Stop()
+
+            sim.ModbusTraceToolStripMenuItem.PerformClick()
+            Assert.Null(sim.modbusTraceWindow)
         End Using
     End Sub
 

@@ -107,6 +107,24 @@ Public Class SimulatorTests
     End Sub
 
     <Fact>
+    Public Sub HelpShowsTheAboutBoxAndTheInstructionLabel()
+        Using sim = OpenSimulator()
+            sim.About.PerformClick()
+            Dim aboutBox = Application.OpenForms.OfType(Of AlienSimulator.AboutBox)().Single()
+            Assert.Equal("Northwind Controls ALiEn 2 Simulator", aboutBox.Text)
+            Assert.Equal("ALiEn 2 Simulator", aboutBox.ProductNameLabel.Text)
+            Assert.Same(ControllerOf(sim), aboutBox.pc)
+            aboutBox.OKButton.PerformClick()
+            Assert.True(aboutBox.IsDisposed)
+
+            sim.InstructionLabelToolStripMenuItem.PerformClick()
+            Dim label = Application.OpenForms.OfType(Of AlienSimulator.InstructionLabel)().Single()
+            Assert.NotNull(label.LabelPic.Image)
+            label.Close()
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ParseDefaultArgsReadsPairsAndFlags()
         Dim options = AlienSimulator.ParseCommandLine.ParseDefaultArgs({"--ModbusServerPort", "502", "--help", "--ModbusTrace", "True"})
         Assert.Equal("502", options("ModbusServerPort"))
