@@ -98,11 +98,16 @@ Partial Public Class Simulator
 
 
         'Set the server port...
+        Dim portIsValid As Boolean = True
         Try
-            ' A missing key (the dictionary indexer throws) or a non-numeric value is swallowed.
-            ' The port then keeps its previous value, which is 0 on first startup.
+            ' A missing key (the dictionary indexer throws) keeps the port's previous value, which
+            ' is 6300 on first startup. A value that is not a number is reported instead.
             ModbusServerPort = CInt(_parsedOptions("ModbusServerPort").ToString)
         Catch ex As Exception
+            If _parsedOptions.ContainsKey("ModbusServerPort") Then
+                portIsValid = False
+                MsgBox("Invalid --ModbusServerPort: " + _parsedOptions("ModbusServerPort"))
+            End If
         End Try
 
         'Handle a request for help
@@ -129,9 +134,8 @@ Partial Public Class Simulator
         End If
 
         'Start the server...
-        If ((_parsedOptions.ContainsKey("ModbusServerStart")) AndAlso (_parsedOptions("ModbusServerStart") = "True")) Then
-            ' If no valid port was given, this passes the field's current value, 0 on first
-            ' startup.
+        If portIsValid AndAlso ((_parsedOptions.ContainsKey("ModbusServerStart")) AndAlso (_parsedOptions("ModbusServerStart") = "True")) Then
+            ' If no port was given, this passes the field's current value, 6300 on first startup.
             StartStopModbusServer(ModbusServerPort)
         End If
 
