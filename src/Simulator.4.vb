@@ -378,9 +378,11 @@ Partial Public Class Simulator
     End Sub
 
     Private Sub TestAutomationToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles TestAutomationToolStripMenuItem.Click
+        ' The server is made once and kept, so a later click leaves it listening.
+        If testComServ IsNot Nothing Then Return
         Dim test As New TestServer(Me, plungerController)
         ' Test clients use the fixed port 65000, separate from the Modbus port.
-        Dim testComServ As New CommunicationServer(65000, AddressOf test.MyRxCallback)
+        testComServ = New CommunicationServer(65000, AddressOf test.MyRxCallback)
     End Sub
 
     Private Sub StartStopModbusServer(Port As Integer)

@@ -61,6 +61,7 @@ Partial Public Class Simulator
     Dim currentFile As String
     Dim mbServ As ModbusServer
     Dim comServ As CommunicationServer
+    Dim testComServ As CommunicationServer
     Dim BuildConfig As BuildConfigData
     Dim _timeControl As TimeControl
     ''' <summary>
