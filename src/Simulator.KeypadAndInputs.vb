@@ -80,7 +80,7 @@ Partial Public Class Simulator
         End If
 
         Dim UOM, PressureUOM, DiffPressureUOM As String
-        Dim iterations As Integer = 0
+        Dim minimum As Integer = 0
         Dim range As Integer
         ' True selects metric labels. The numbers themselves are not converted, only the unit text
         ' changes.
@@ -104,8 +104,8 @@ Partial Public Class Simulator
         linePressureMinLabel.Text = "0" + PressureUOM
         linePressureSlider.Maximum = range
         linePressureValue.Maximum = range / 10
-        ' iterations is 0 here, so every slider starts at zero.
-        linePressureSlider.Minimum = iterations
+        ' minimum is 0 here, so every slider starts at zero.
+        linePressureSlider.Minimum = minimum
         ' "/" yields a Double, which is rounded to even when stored in the Integer property. For
         ' example, 250 / 100 = 2.5 becomes 2.
         linePressureSlider.LargeChange = range / 20
@@ -117,7 +117,7 @@ Partial Public Class Simulator
         casingPressureMinLabel.Text = "0" + PressureUOM
         casingPressureSlider.Maximum = range
         casingPressureValue.Maximum = range / 10
-        casingPressureSlider.Minimum = iterations
+        casingPressureSlider.Minimum = minimum
         casingPressureSlider.LargeChange = range / 20
         casingPressureSlider.SmallChange = range / 100
         casingPressureSlider.TickFrequency = range / 10
@@ -127,7 +127,7 @@ Partial Public Class Simulator
         diffPressureMinLabel.Text = "0" + DiffPressureUOM
         diffPressureSlider.Maximum = range
         diffPressureValue.Maximum = range / 10
-        diffPressureSlider.Minimum = iterations
+        diffPressureSlider.Minimum = minimum
         diffPressureSlider.LargeChange = range / 20
         diffPressureSlider.SmallChange = range / 100
         diffPressureSlider.TickFrequency = range / 10
@@ -137,7 +137,7 @@ Partial Public Class Simulator
         tubingPressureMinLabel.Text = "0" + PressureUOM
         tubingPressureSlider.Maximum = range
         tubingPressureValue.Maximum = range / 10
-        tubingPressureSlider.Minimum = iterations
+        tubingPressureSlider.Minimum = minimum
         tubingPressureSlider.LargeChange = range / 20
         tubingPressureSlider.SmallChange = range / 100
         tubingPressureSlider.TickFrequency = range / 10
@@ -145,12 +145,12 @@ Partial Public Class Simulator
         ' Velocity is not scaled. The slider, the box and the labels all share the same integer
         ' range.
         range = plungerController.GetSasquatchMaxVelocity()
-        iterations = 0
+        minimum = 0
         sasquatchVelocityMaxLabel.Text = range.ToString + UOM
-        sasquatchVelocityMinLabel.Text = iterations.ToString + UOM
+        sasquatchVelocityMinLabel.Text = minimum.ToString + UOM
         sasquatchVelocitySlider.Maximum = range
         sasquatchVelocityValue.Maximum = range
-        sasquatchVelocitySlider.Minimum = iterations
+        sasquatchVelocitySlider.Minimum = minimum
         sasquatchVelocitySlider.LargeChange = range / 20
         sasquatchVelocitySlider.SmallChange = range / 100
         sasquatchVelocitySlider.TickFrequency = range / 10

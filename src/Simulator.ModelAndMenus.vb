@@ -21,7 +21,7 @@ Partial Public Class Simulator
         End If
     End Sub
 
-    Private Sub flowDPSlider_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles diffPressureSlider.ValueChanged
+    Private Sub diffPressureSlider_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles diffPressureSlider.ValueChanged
         ' The slider holds tenths, so slider 125 shows 12.5. The controller is given the raw
         ' slider value, 125. Writing the box back into the slider below sets the same value, and
         ' TrackBar raises no event for an unchanged value, so the two handlers do not loop.
@@ -29,7 +29,7 @@ Partial Public Class Simulator
         plungerController.SetSensorVal(Controller.Sensor.flowDP, diffPressureSlider.Value)
     End Sub
 
-    Private Sub flowDPValue_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles diffPressureValue.ValueChanged
+    Private Sub diffPressureValue_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles diffPressureValue.ValueChanged
         diffPressureSlider.Value = diffPressureValue.Value * 10
     End Sub
 
@@ -69,20 +69,20 @@ Partial Public Class Simulator
         Keypad.Size = New System.Drawing.Size(504, 504)
 
         ' Resize to wee buttons
-        Dim button1 As String
+        Dim buttonName As String
         Dim buttonGeometryMap = BuildConfig.ButtonGeometryMap
         Dim buttonPictureBoxMap = BuildConfig.ButtonPictureBoxMap
         ' Every key in the geometry map must also exist in the picture box map, or the lookup
         ' throws.
-        For Each button1 In BuildConfig.ButtonGeometryMap.Keys
-            Dim newButtonLocation = buttonGeometryMap(button1)
+        For Each buttonName In BuildConfig.ButtonGeometryMap.Keys
+            Dim newButtonGeometry = buttonGeometryMap(buttonName)
             ' Nothing here is an empty Size, so a map entry of 0 x 0 keeps the designer size. In
             ' the same way, a Location of (0, 0) below is treated as absent.
-            If newButtonLocation.Size <> Nothing Then
-                buttonPictureBoxMap(button1).Size = buttonGeometryMap(button1).Size
+            If newButtonGeometry.Size <> Nothing Then
+                buttonPictureBoxMap(buttonName).Size = buttonGeometryMap(buttonName).Size
             End If
-            If newButtonLocation.Location <> Nothing Then
-                buttonPictureBoxMap(button1).Location = buttonGeometryMap(button1).Location
+            If newButtonGeometry.Location <> Nothing Then
+                buttonPictureBoxMap(buttonName).Location = buttonGeometryMap(buttonName).Location
             End If
         Next
 
@@ -112,15 +112,15 @@ Partial Public Class Simulator
                 Size = New System.Drawing.Size(913, 576)
 
                 ' Adjust for Tubing Pressure removal
-                Dim pieces() As Control = {tubingPressureMaxLabel,
+                Dim tubingPieces() As Control = {tubingPressureMaxLabel,
                                 tubingPressureMinLabel,
                                 tubingPressureSlider,
                                 tubingPressureSliderTitle,
                                 tubingPressureStatus,
                                 tubingPressureStatusTitle,
                                 tubingPressureValue}
-                For count = 0 To pieces.Length - 1 Step 1
-                    pieces(count).Visible = False
+                For count = 0 To tubingPieces.Length - 1 Step 1
+                    tubingPieces(count).Visible = False
                 Next
 
                 Dim offset As Integer
@@ -129,14 +129,14 @@ Partial Public Class Simulator
                 ' with the velocity slider at 300 and the tubing slider at 80, every velocity
                 ' control moves 220 left.
                 offset = sasquatchVelocitySlider.Location.X - tubingPressureSlider.Location.X
-                Dim pieces2() As Control = {sasquatchVelocityCode,
+                Dim velocityPieces() As Control = {sasquatchVelocityCode,
                                 sasquatchVelocityLabel,
                                 sasquatchVelocityMaxLabel,
                                 sasquatchVelocityMinLabel,
                                 sasquatchVelocitySlider,
                                 sasquatchVelocityValue}
-                For Each dancer As Control In pieces2
-                    dancer.Location = New Point(dancer.Location.X - offset, dancer.Location.Y)
+                For Each piece As Control In velocityPieces
+                    piece.Location = New Point(piece.Location.X - offset, piece.Location.Y)
                 Next
 
             Else
@@ -182,19 +182,19 @@ Partial Public Class Simulator
         Keypad.Size = New System.Drawing.Size(CInt(Keypad.Size.Width * scale), CInt(Keypad.Size.Height * scale))
 
         ' Resize to wee buttons
-        Dim button1 As String
+        Dim buttonName As String
         Dim buttonGeometryMap = BuildConfig.ButtonGeometryMap
         Dim buttonPictureBoxMap = BuildConfig.ButtonPictureBoxMap
-        For Each button1 In BuildConfig.ButtonGeometryMap.Keys
-            Dim newButtonLocation = buttonGeometryMap(button1)
-            If newButtonLocation.Size <> Nothing Then
+        For Each buttonName In BuildConfig.ButtonGeometryMap.Keys
+            Dim newButtonGeometry = buttonGeometryMap(buttonName)
+            If newButtonGeometry.Size <> Nothing Then
                 ' Button size is scaled from the picture box's current size, which updateModel has
                 ' just set from the map.
-                buttonPictureBoxMap(button1).Height = CInt(buttonPictureBoxMap(button1).Height * scale)
-                buttonPictureBoxMap(button1).Width = CInt(buttonPictureBoxMap(button1).Width * scale)
+                buttonPictureBoxMap(buttonName).Height = CInt(buttonPictureBoxMap(buttonName).Height * scale)
+                buttonPictureBoxMap(buttonName).Width = CInt(buttonPictureBoxMap(buttonName).Width * scale)
             End If
-            If newButtonLocation.Location <> Nothing Then
-                buttonPictureBoxMap(button1).Location = New Point(CInt(buttonPictureBoxMap(button1).Location.X * scale), CInt(buttonPictureBoxMap(button1).Location.Y * scale))
+            If newButtonGeometry.Location <> Nothing Then
+                buttonPictureBoxMap(buttonName).Location = New Point(CInt(buttonPictureBoxMap(buttonName).Location.X * scale), CInt(buttonPictureBoxMap(buttonName).Location.Y * scale))
             End If
         Next
 
@@ -220,9 +220,9 @@ Partial Public Class Simulator
 
     Private Sub ModelToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ALiEn2ToolStripMenuItem.Click, ALiEn2ExpertToolStripMenuItem.Click, ALiEn2CRToolStripMenuItem.Click
         ' uncheck all but the selected one
-        Dim syn = New Object() {ALiEn2ToolStripMenuItem, ALiEn2ExpertToolStripMenuItem, ALiEn2CRToolStripMenuItem}
+        Dim modelItems = New Object() {ALiEn2ToolStripMenuItem, ALiEn2ExpertToolStripMenuItem, ALiEn2CRToolStripMenuItem}
         Dim displayTextColor As Color = Color.Cyan
-        For Each item As Object In syn
+        For Each item As Object In modelItems
             If item IsNot sender Then
                 item.Checked = False
             End If
