@@ -33,14 +33,14 @@ Public Class ModbusServer
         MyProcessModbusDel = AddressOf ProcessModbus
         ' Every function code the debug parsers can meet needs a key here; a missing key throws,
         ' and the parser then logs the exception and returns an empty string.
-        mbCodeLookup.Add(CInt(ModbusCodes.READ_COIL), "read  1")
-        mbCodeLookup.Add(CInt(ModbusCodes.READ_DISCRETE), "read  2")
-        mbCodeLookup.Add(CInt(ModbusCodes.READ_HOLDING), "read  4")
-        mbCodeLookup.Add(CInt(ModbusCodes.READ_INPUT), "read  3")
-        mbCodeLookup.Add(CInt(ModbusCodes.WRITE_SINGLE_COIL), "write 1")
-        mbCodeLookup.Add(CInt(ModbusCodes.WRITE_SINGLE_REG), "write 4")
-        mbCodeLookup.Add(CInt(ModbusCodes.WRITE_MULTI_COIL), "write 1")
-        mbCodeLookup.Add(CInt(ModbusCodes.WRITE_MULTI_REG), "write 4")
+        mbCodeLookup.Add(ModbusCodes.READ_COIL, "read  1")
+        mbCodeLookup.Add(ModbusCodes.READ_DISCRETE, "read  2")
+        mbCodeLookup.Add(ModbusCodes.READ_HOLDING, "read  4")
+        mbCodeLookup.Add(ModbusCodes.READ_INPUT, "read  3")
+        mbCodeLookup.Add(ModbusCodes.WRITE_SINGLE_COIL, "write 1")
+        mbCodeLookup.Add(ModbusCodes.WRITE_SINGLE_REG, "write 4")
+        mbCodeLookup.Add(ModbusCodes.WRITE_MULTI_COIL, "write 1")
+        mbCodeLookup.Add(ModbusCodes.WRITE_MULTI_REG, "write 4")
         ' These keys must exist before ProcessModbus reads them, because Item throws on a missing
         ' key.
         TraceOptions.Item("rx") = True
@@ -56,8 +56,7 @@ Public Class ModbusServer
     Function ModbusGetUint16(ByVal buffer() As Byte, ByVal index As Integer) As UInt16
         ' Modbus sends words high byte first, and BitConverter reads them in host order
         ' (little-endian on Windows), so the two bytes are swapped. Bytes 01 02 give 258.
-        Dim word As UInt16 = BitConverter.ToUInt16(ArrayReverse(BitConverter.GetBytes(BitConverter.ToUInt16(buffer, index))), 0)
-        Return word
+        Return BitConverter.ToUInt16(ArrayReverse(BitConverter.GetBytes(BitConverter.ToUInt16(buffer, index))), 0)
     End Function
 
     ''' <summary>
@@ -68,7 +67,6 @@ Public Class ModbusServer
         ' do our best to make a nice human readable debug string
         Dim s As String = ""
         Try
-            Dim sv As Byte = buffer(0)
             Dim fc As Integer = buffer(1)
             Dim reg As UInt16 = ModbusGetUint16(buffer, 2)
             ' Single writes leave this at 1, so the range shows one register.
@@ -90,8 +88,7 @@ Public Class ModbusServer
                         values.Add(ModbusGetUint16(buffer, index * 2 + 7))
                     Next
                 Case ModbusCodes.WRITE_SINGLE_REG
-                    Dim index = 4
-                    values.Add(ModbusGetUint16(buffer, index))
+                    values.Add(ModbusGetUint16(buffer, 4))
                 Case ModbusCodes.WRITE_SINGLE_COIL
                     ' we don't interpret zero and 0Xff here
 
@@ -126,7 +123,6 @@ Public Class ModbusServer
         ' do our best to make a nice human readable debug string
         Dim s As String = ""
         Try
-            Dim sv As Byte = buffer(0)
             Dim fc As Integer = buffer(1)
             Dim values As New List(Of String)
             Select Case fc

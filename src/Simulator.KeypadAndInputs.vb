@@ -395,10 +395,8 @@ Partial Public Class Simulator
 #Region "Keypad Events"
 
     Public Sub Keypad_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Keypad.KeyDown
-        Dim pressedKey As Keys = e.KeyCode
-
         ' Keys not listed here are ignored.
-        Select Case pressedKey
+        Select Case e.KeyCode
             Case Keys.D0, Keys.NumPad0
                 KeypPress(Key.Zero)
             Case Keys.D1, Keys.NumPad1
@@ -455,9 +453,7 @@ Partial Public Class Simulator
     ''' different Key stays held until the 5 s timeout.
     ''' </summary>
     Public Sub Keypad_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Keypad.KeyUp
-        Dim pressedKey As Keys = e.KeyCode
-
-        Select Case pressedKey
+        Select Case e.KeyCode
             Case Keys.D0, Keys.NumPad0
                 KeyRelease(Key.Zero)
             Case Keys.D1, Keys.NumPad1

@@ -102,7 +102,7 @@ Partial Public Class Simulator
         Try
             ' A missing key (the dictionary indexer throws) keeps the port's previous value, which
             ' is 6300 on first startup. A value that is not a number is reported instead.
-            ModbusServerPort = CInt(_parsedOptions("ModbusServerPort").ToString)
+            ModbusServerPort = CInt(_parsedOptions("ModbusServerPort"))
         Catch ex As Exception
             If _parsedOptions.ContainsKey("ModbusServerPort") Then
                 portIsValid = False
