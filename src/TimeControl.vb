@@ -27,25 +27,25 @@ Public Class TimeControl
 
     Private Sub ButtonAdvance10s_Click(sender As Object, e As EventArgs) Handles ButtonAdvance10s.Click
 
-        AdvanceTicks(1000)
+        AdvanceTicks(10 * TicksPerSecond)
 
     End Sub
 
     Private Sub ButtonAdvance1m_Click(sender As Object, e As EventArgs) Handles ButtonAdvance1m.Click
 
-        AdvanceTicks(6000)
+        AdvanceTicks(SecondsPerMinute * TicksPerSecond)
 
     End Sub
 
     Private Sub ButtonAdvance10m_Click(sender As Object, e As EventArgs) Handles ButtonAdvance10m.Click
 
-        AdvanceTicks(60000)
+        AdvanceTicks(10 * SecondsPerMinute * TicksPerSecond)
 
     End Sub
 
     Private Sub ButtonAdvance1h_Click(sender As Object, e As EventArgs) Handles ButtonAdvance1h.Click
 
-        AdvanceTicks(360000)
+        AdvanceTicks(SecondsPerHour * TicksPerSecond)
 
     End Sub
 End Class
