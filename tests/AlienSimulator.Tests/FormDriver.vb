@@ -48,6 +48,8 @@ Module FormDriver
     ''' Answers the next open or save dialog with the given file name.
     ''' </summary>
     Public Sub WhenFileDialogShown(fileName As String)
+        ' Mono's dialog opens in Desktop when its last folder is gone, and refuses to save if Desktop does not exist.
+        IO.Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.Desktop))
         WhenShown(Of Form)(
             Sub(dialog)
                 dialog.Controls.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = fileName
